@@ -252,7 +252,9 @@ Public Class Form1
         If My.Settings.SaveToolPosition Then
             Try
                 ' Any failure building or applying the stored point is swallowed, and the form
-                ' keeps its CenterScreen position.
+                ' keeps its CenterScreen position. Windows has placed the form before Load; Mono
+                ' places a CenterScreen form after Load, so Manual keeps the stored point there.
+                StartPosition = FormStartPosition.Manual
                 Me.Location = New Point(My.Settings.LocationX, My.Settings.LocationY)
             Catch ex As Exception
 
