@@ -1,7 +1,9 @@
 ' Stand-in for the WScript.Shell COM object of Windows Script Host, with only the members that
 ' Form1.launchragepluginhook calls. Mono has no COM: CreateObject("WScript.Shell") makes this
-' class through its ProgId. A saved shortcut is an executable file that starts TargetPath in
-' WorkingDirectory; env reads it while the start runs, so the tool may delete it right after.
+' class through its ProgId. On Windows, the shell reads a shortcut while Process.Start opens it,
+' so the tool deletes it right after. Mono's Process.Start returns before the started file runs,
+' so here the saved shortcut is an executable file that does nothing itself, and Save watches it
+' (inotify): when it is opened, TargetPath starts in WorkingDirectory.
 Namespace IWshRuntimeLibrary
 <System.Runtime.InteropServices.ProgId("WScript.Shell")>
 Public Class WshShell
@@ -20,6 +22,12 @@ End Class
 
 Public Class WshShortcut
     Private Declare Function chmod Lib "libc" (ByVal path As String, ByVal mode As Integer) As Integer
+    Private Declare Function inotify_init Lib "libc" () As Integer
+    Private Declare Function inotify_add_watch Lib "libc" (ByVal watch As Integer, ByVal path As String, ByVal mask As Integer) As Integer
+    Private Declare Function read Lib "libc" (ByVal watch As Integer, ByVal buffer As Byte(), ByVal count As IntPtr) As IntPtr
+    Private Declare Function close Lib "libc" (ByVal watch As Integer) As Integer
+    Private Const IN_OPEN As Integer = &H20
+    Private Const IN_DELETE_SELF As Integer = &H400
 
     Private ReadOnly FullName As String
     Public Property TargetPath As String = ""
@@ -37,17 +45,21 @@ Public Class WshShortcut
         Return path.Replace("\", "/")
     End Function
 
-    ''' <summary>
-    ''' Quoted for the -S string of env, which keeps everything inside single quotes but \' and \\.
-    ''' </summary>
-    Private Shared Function Quoted(ByVal path As String) As String
-        Return "'" + UnixPath(path).Replace("'", "\'") + "'"
-    End Function
-
     Public Sub Save()
-        IO.File.WriteAllText(FullName, "#!/usr/bin/env -S sh -c 'cd ""$0"" && exec ""$1""' " + Quoted(WorkingDirectory) + " " + Quoted(TargetPath) + vbLf +
+        IO.File.WriteAllText(FullName, "#!/bin/true" + vbLf + "# TargetPath: " + TargetPath + vbLf + "# WorkingDirectory: " + WorkingDirectory + vbLf +
             "# IconLocation: " + IconLocation + vbLf)
         chmod(FullName, &O755)
+        Dim watch = inotify_init()
+        inotify_add_watch(watch, FullName, IN_OPEN Or IN_DELETE_SELF)
+        Dim target As New ProcessStartInfo(UnixPath(TargetPath)) With {.WorkingDirectory = UnixPath(WorkingDirectory), .UseShellExecute = False}
+        Dim opened As New Threading.Thread(
+            Sub()
+                Dim happened(63) As Byte
+                read(watch, happened, New IntPtr(happened.Length))
+                close(watch)
+                If (BitConverter.ToInt32(happened, 4) And IN_OPEN) <> 0 Then Process.Start(target)
+            End Sub)
+        opened.Start()
     End Sub
 End Class
 End Namespace

@@ -198,18 +198,10 @@ Public Class CurrentVersionTests
         Registry.SetValue(Host.GameKey, "InstallFolder", Host.Game)
         Dim tool = LaterStart()
         tool.OpenSettingsPathToolStripMenuItem.PerformClick()
-        Assert.Contains("explorer: ./C:/Users/" & Environment.UserName & "/AppData/Local/GTA_V_Install_Path_Tool" & vbLf, Explored())
+        Assert.Contains("explorer: ./C:/Users/" & Environment.UserName & "/AppData/Local/GTA_V_Install_Path_Tool" & vbLf, Host.Explored())
         tool.OpenInstalledPathToolStripMenuItem.PerformClick()
-        Assert.Contains("explorer: " & Host.Game & vbLf, Explored())
+        Assert.Contains("explorer: " & Host.Game & vbLf, Host.Explored())
     End Sub
-
-    ''' <summary>
-    ''' What the stand-in explorer showed, once it has shown the latest folder.
-    ''' </summary>
-    Private Function Explored() As String
-        Threading.Thread.Sleep(1000)
-        Return File.ReadAllText("explorer.log")
-    End Function
 
     <Fact>
     Public Sub AboutOpensTheAboutWindow()

@@ -74,6 +74,14 @@ Public Module Host
         GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(application, Array.AsReadOnly(arguments))
     End Sub
 
+    ''' <summary>
+    ''' What the stand-in explorer showed, once it has shown the latest folder.
+    ''' </summary>
+    Public Function Explored() As String
+        Threading.Thread.Sleep(1000)
+        Return File.ReadAllText("explorer.log")
+    End Function
+
     Public Function SettingsFolder(ByVal program As String) As String
         Return Path.Combine(Work, "C:/Users/" & Environment.UserName & "/AppData/Local/" & program)
     End Function
