@@ -49,6 +49,7 @@ Public Class CurrentVersionTests
     <Fact>
     Public Sub LaterStartRestoresSlotsLabelsCountAndPosition()
         Registry.SetValue(Host.GameKey, "InstallFolder", Host.Game)
+        Settings("SaveToolPosition") = True
         Settings("LocationX") = 40
         Settings("LocationY") = 50
         Settings("number") = "4"
@@ -105,6 +106,7 @@ Public Class CurrentVersionTests
     <Fact>
     Public Sub SetSelectedPathWritesTheRegistryAndClosesTheTool()
         Directory.CreateDirectory("C:/ProgramData/Rockstar Games/Launcher/cache")
+        Settings("closetool") = True
         Dim tool = LaterStart("[Paths]", "Path_2=" & Host.Game)
         tool.RadioButton2.PerformClick()
         File.Copy("/bin/sleep", "SocialClubHelper", True)
@@ -169,16 +171,16 @@ Public Class CurrentVersionTests
         tool.ExitToolWhenPathIsSelectedToolStripMenuItem.PerformClick()
         tool.SaveToolPositionToolStripMenuItem.PerformClick()
         Settings.Reload()
-        Assert.False(CBool(Settings("closetool")) OrElse CBool(Settings("SaveToolPosition")))
-        tool.Close()
-        Dim nextStart = LaterStart()
-        Assert.False(nextStart.ExitToolWhenPathIsSelectedToolStripMenuItem.Checked OrElse nextStart.SaveToolPositionToolStripMenuItem.Checked)
-        nextStart.Location = New Point(70, 80)
+        Assert.True(CBool(Settings("closetool")) AndAlso CBool(Settings("SaveToolPosition")))
+        tool.Location = New Point(70, 80)
         For tick = 1 To 20
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         Next
         Assert.Equal(New Point(70, 80), New Point(CInt(Settings("LocationX")), CInt(Settings("LocationY"))))
+        tool.Close()
+        Dim nextStart = LaterStart()
+        Assert.True(nextStart.ExitToolWhenPathIsSelectedToolStripMenuItem.Checked AndAlso nextStart.SaveToolPositionToolStripMenuItem.Checked)
     End Sub
 
     <Fact>

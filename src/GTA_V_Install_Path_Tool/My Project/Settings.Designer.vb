@@ -45,7 +45,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("True")>
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>
         Public Property SaveToolPosition() As Boolean
             Get
                 Return CType(Me("SaveToolPosition"), Boolean)
@@ -56,7 +56,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("True")>
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>
         Public Property closetool() As Boolean
             Get
                 Return CType(Me("closetool"), Boolean)
