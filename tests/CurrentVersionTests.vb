@@ -211,7 +211,7 @@ Public Class CurrentVersionTests
         tool.AboutToolStripMenuItem.PerformClick()
         Dim about = Application.OpenForms.OfType(Of GTA_V_Install_Path_Tool.About)().Single()
         Assert.True(about.Visible)
-        Assert.Equal("GTA V InstallPath Tool - " & Application.ProductVersion, about.Label1.Text)
+        Assert.Equal("GTA V InstallPath Tool - " & Host.ProductVersion(GetType(Current)), about.Label1.Text)
     End Sub
 
     <Fact>

@@ -82,6 +82,14 @@ Public Module Host
         Return File.ReadAllText("explorer.log")
     End Function
 
+    ''' <summary>
+    ''' The program's Application.ProductVersion. In the test host, Application reads it from the
+    ''' assembly that asks.
+    ''' </summary>
+    Public Function ProductVersion(ByVal program As Type) As String
+        Return program.Assembly.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion
+    End Function
+
     Public Function SettingsFolder(ByVal program As String) As String
         Return Path.Combine(Work, "C:/Users/" & Environment.UserName & "/AppData/Local/" & program)
     End Function

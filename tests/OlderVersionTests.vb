@@ -74,7 +74,7 @@ Public Class OlderVersionTests
     <Fact>
     Public Sub CreditsShowTheVersion()
         Dim tool = Start()
-        Assert.StartsWith("GTA V Installpath Tool - " & Application.ProductVersion & vbNewLine & "Developer: ",
+        Assert.StartsWith("GTA V Installpath Tool - " & Host.ProductVersion(GetType(Older)) & vbNewLine & "Developer: ",
                           Host.Answered(AddressOf tool.CreditsToolStripMenuItem1.PerformClick).Single())
     End Sub
 
