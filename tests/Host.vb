@@ -96,7 +96,7 @@ Public Module Host
 
     ''' <summary>
     ''' Runs the action while answering the message boxes and folder dialogs that it opens, in order,
-    ''' with the given results (one more than given is answered OK), and returns what each one said:
+    ''' with the given results (any further one with OK), and returns what each one said:
     ''' a message box its message, a folder dialog its title.
     ''' </summary>
     Public Function Answered(ByVal action As Action, ByVal ParamArray results As DialogResult()) As List(Of String)
