@@ -116,17 +116,16 @@ static int find_key(const char *text, const char *section, const char *key, stru
 int GetPrivateProfileStringA(const char *lpAppName, const char *lpKeyName, const char *lpDefault,
                              char *lpReturnedString, int nSize, const char *lpFileName)
 {
-    char *text = read_profile(lpFileName);
+    char *text;
     struct place at;
     const char *value = lpDefault ? lpDefault : "", *value_end = value + strlen(value);
     size_t n;
+    if (nSize <= 0)
+        return 0;
+    text = read_profile(lpFileName);
     if (find_key(text, lpAppName, lpKeyName, &at) == 2) {
         value = at.value;
         value_end = at.value_end;
-    }
-    if (nSize <= 0) {
-        free(text);
-        return 0;
     }
     n = value_end - value;
     if (n > (size_t)nSize - 1)
