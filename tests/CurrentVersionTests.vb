@@ -5,7 +5,6 @@ Imports Current = GTA_V_Install_Path_Tool.Form1
 ''' </summary>
 Public Class CurrentVersionTests
     Private Const Disabled As String = "This feature is disabled until further tests!" & vbCrLf & "(For the new launcher)"
-    Private Const StartLauncher As String = "Now start the Rockstar Games launcher." & vbCrLf & vbCrLf & "After starting the launcher, the game will install a small update and then the path changing is completed!"
     Private ReadOnly Ini As String = Path.Combine(Host.SettingsFolder("GTA_V_Install_Path_Tool"), "settings.ini")
     Private ReadOnly Settings As Configuration.ApplicationSettingsBase = Host.Settings(GetType(Current))
     Private Shown As List(Of String)
@@ -124,9 +123,13 @@ Public Class CurrentVersionTests
 
     <Fact>
     Public Sub SetSelectedPathRefusesAnEmptySlot()
+        Directory.CreateDirectory("C:/ProgramData/Rockstar Games/Launcher/cache")
+        Settings("closetool") = True
         Dim tool = LaterStart()
-        Assert.Equal({"Please select a Valid GTA V Path", StartLauncher}, Host.Answered(AddressOf tool.Button1.PerformClick))
+        Assert.Equal({"Please select a Valid GTA V Path"}, Host.Answered(AddressOf tool.Button1.PerformClick))
         Assert.Null(InstallFolder())
+        Assert.True(Directory.Exists("C:/ProgramData/Rockstar Games/Launcher/cache"))
+        Assert.False(tool.IsDisposed)
     End Sub
 
     <Fact>

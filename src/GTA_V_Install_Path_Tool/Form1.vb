@@ -372,15 +372,16 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Uses the same slot mapping as SetRegistry. For an empty slot this is what shows the error,
-    ''' since SetRegistry skips it without a word. For a filled slot it writes the same value again
-    ''' after Button1_Click's own SetRegistry call.
+    ''' since SetRegistry skips it without a word, and returns False. For a filled slot it writes
+    ''' the value and returns True; Button1_Click's own SetRegistry call then writes it again.
     ''' </summary>
-    Public Sub CheckRadioAndSet()
+    Public Function CheckRadioAndSet() As Boolean
         If RadioButton1.Checked = True Then
             If TextBox2.Text = String.Empty Then
                 MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
             Else
                 SetRegistry()
+                Return True
             End If
         Else
             If RadioButton2.Checked = True Then
@@ -388,6 +389,7 @@ Public Class Form1
                     MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                 Else
                     SetRegistry()
+                    Return True
                 End If
             Else
                 If RadioButton3.Checked = True Then
@@ -395,6 +397,7 @@ Public Class Form1
                         MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                     Else
                         SetRegistry()
+                        Return True
                     End If
                 Else
                     If RadioButton4.Checked = True Then
@@ -402,6 +405,7 @@ Public Class Form1
                             MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                         Else
                             SetRegistry()
+                            Return True
                         End If
                     Else
                         If RadioButton5.Checked = True Then
@@ -409,6 +413,7 @@ Public Class Form1
                                 MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                             Else
                                 SetRegistry()
+                                Return True
                             End If
                         Else
                             If RadioButton6.Checked = True Then
@@ -416,6 +421,7 @@ Public Class Form1
                                     MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                                 Else
                                     SetRegistry()
+                                    Return True
                                 End If
                             Else
                                 If RadioButton7.Checked = True Then
@@ -423,6 +429,7 @@ Public Class Form1
                                         MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                                     Else
                                         SetRegistry()
+                                        Return True
                                     End If
                                 Else
                                     If RadioButton8.Checked = True Then
@@ -430,6 +437,7 @@ Public Class Form1
                                             MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                                         Else
                                             SetRegistry()
+                                            Return True
                                         End If
                                     Else
                                         If RadioButton9.Checked = True Then
@@ -437,6 +445,7 @@ Public Class Form1
                                                 MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                                             Else
                                                 SetRegistry()
+                                                Return True
                                             End If
                                         Else
                                             If RadioButton10.Checked = True Then
@@ -444,6 +453,7 @@ Public Class Form1
                                                     MsgBox("Please select a Valid GTA V Path", MsgBoxStyle.Critical)
                                                 Else
                                                     SetRegistry()
+                                                    Return True
                                                 End If
                                             End If
                                         End If
@@ -455,7 +465,8 @@ Public Class Form1
                 End If
             End If
         End If
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
     ''' Starts RAGEPluginHook.exe from the current install folder through a temporary shortcut.
@@ -481,7 +492,7 @@ Public Class Form1
         ' variables.
         shortcutObj.TargetPath = shellObj.ExpandEnvironmentStrings(TextBox1.Text + "\RAGEPluginHook.exe")
         shortcutObj.WorkingDirectory() = shellObj.ExpandEnvironmentStrings(TextBox1.Text)
-        shortcutObj.IconLocation = TextBox2.Text + "," + CStr(0)
+        shortcutObj.IconLocation = TextBox1.Text + "\RAGEPluginHook.exe," + CStr(0)
         shortcutObj.Save()
 
         ' Starting a .lnk goes through the shell, which resolves the shortcut's target and working
@@ -722,6 +733,11 @@ Public Class Form1
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
+        ' An empty slot stops here once its error is shown: nothing is removed, written or launched.
+        If CheckRadioAndSet() = False Then
+            Exit Sub
+        End If
+
         Try
             ' Deletes the launcher's cache folder and everything in it. Any failure is swallowed,
             ' including the folder not existing or files being in use, so the path change still
@@ -731,12 +747,9 @@ Public Class Form1
 
         End Try
 
-        ' Order of the steps: the cache is removed, then the registry is written, then the launch,
-        ' then the launcher message, then the optional exit. For an empty slot the registry is
-        ' left alone and the error appears, but the cache is already gone and the later steps
-        ' still run.
+        ' Order of the steps: the registry is written, then the cache is removed, then the launch,
+        ' then the launcher message, then the optional exit.
         SetRegistry()
-        CheckRadioAndSet()
         If CheckBox1.Checked = True Then
             LaunchPath()
         End If
