@@ -59,6 +59,7 @@ Public Class Form1
                 ' Reading the value back makes TextBox1 show what the registry now holds.
                 Dim RegKey As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
                 TextBox1.Text = RegKey
+                MsgBox("Successful changed to " & TextBox1.Text)
             End If
         Else
             If TextBox2.Text = "" Then
@@ -66,9 +67,9 @@ Public Class Form1
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\Grand Theft Auto V", "InstallFolder", TextBox2.Text)
                 Dim RegKey As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
                 TextBox1.Text = RegKey
+                MsgBox("Successful changed to " & TextBox1.Text)
             End If
         End If
-        MsgBox("Successful changed to " & TextBox1.Text)
     End Sub
     Private Sub CreditsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CreditsToolStripMenuItem1.Click
         MsgBox("GTA V Installpath Tool - " & Application.ProductVersion & vbNewLine & "Developer: Jordan Reyes" & vbNewLine & vbNewLine & "GTA V Installpath Tool is an Software that help you to Change your Install Path for Social Club (GTA V)." & vbNewLine & vbNewLine & "Grand Theft Auto V are trademarks of Rockstar Games." & vbNewLine & "GTA V Installpath Tool is not affiliated with Rockstar Games.")
