@@ -52,7 +52,7 @@ Public Class Form1
     ''' <summary>
     ''' A double quote, so label keys read like: Label: "First Selected Path".
     ''' </summary>
-    Private gg As String = ControlChars.Quote
+    Private quote As String = ControlChars.Quote
 
     ''' <summary>
     ''' Read once when the form object is constructed, before Load runs. SetRegistry does not
@@ -62,7 +62,7 @@ Public Class Form1
     Private readValue64 = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\WOW6432Node\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
     Private readValue32 = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
 
-    Private p() As Process
+    Private socialClubHelpers() As Process
 
     ''' <summary>
     ''' First-run seeding: shows the current registry path and stores it as slot 1, in both TextBox2
@@ -218,16 +218,16 @@ Public Class Form1
         TextBox11.Text = INI_ReadValueFromFile(GTApaths, "Path_10", "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
 
         ' Label N+1 belongs to slot N and is read under that slot's ordinal key.
-        Label2.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "First Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label3.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Second Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label4.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Third Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label5.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Fourth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label6.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Fifth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label7.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Sixth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label8.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Seventh Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label9.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Eighth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label10.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Ninth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        Label11.Text = INI_ReadValueFromFile(Labels, "Label: " + gg + "Tenth Selected Path" + gg, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label2.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "First Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label3.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Second Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label4.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Third Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label5.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Fourth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label6.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Fifth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label7.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Sixth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label8.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Seventh Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label9.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Eighth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label10.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Ninth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        Label11.Text = INI_ReadValueFromFile(Labels, "Label: " + quote + "Tenth Selected Path" + quote, "", "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
 
 
         ' The tick handler saves the window position every 500 ms. A Windows Forms timer only
@@ -323,16 +323,16 @@ Public Class Form1
     ''' </summary>
     Public Sub SetDefLabelsSettings()
 
-        INI_WriteValueToFile(Labels, "Label: " + gg + "First Selected Path" + gg, Label2.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Second Selected Path" + gg, Label3.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Third Selected Path" + gg, Label4.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Fourth Selected Path" + gg, Label5.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Fifth Selected Path" + gg, Label6.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Sixth Selected Path" + gg, Label7.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Seventh Selected Path" + gg, Label8.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Eighth Selected Path" + gg, Label9.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Ninth Selected Path" + gg, Label10.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
-        INI_WriteValueToFile(Labels, "Label: " + gg + "Tenth Selected Path" + gg, Label11.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "First Selected Path" + quote, Label2.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Second Selected Path" + quote, Label3.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Third Selected Path" + quote, Label4.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Fourth Selected Path" + quote, Label5.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Fifth Selected Path" + quote, Label6.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Sixth Selected Path" + quote, Label7.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Seventh Selected Path" + quote, Label8.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Eighth Selected Path" + quote, Label9.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Ninth Selected Path" + quote, Label10.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
+        INI_WriteValueToFile(Labels, "Label: " + quote + "Tenth Selected Path" + quote, Label11.Text, "C:\Users\" + Environment.UserName + "\AppData\Local\GTA_V_Install_Path_Tool\settings.ini")
 
 
     End Sub
@@ -674,8 +674,8 @@ Public Class Form1
     ''' the launcher is open; both branches only show a message.
     ''' </summary>
     Private Sub CheckIfRunning()
-        p = Process.GetProcessesByName("SocialClubHelper")
-        If p.Count > 0 Then
+        socialClubHelpers = Process.GetProcessesByName("SocialClubHelper")
+        If socialClubHelpers.Count > 0 Then
             MsgBox("Rockstar Games Launcher is running!" & vbCrLf & vbCrLf & "Now restart the whole launcher." & vbCrLf & "After restarting, the game will install a small update and then the path changing is completed!", MsgBoxStyle.Exclamation)
         Else
             MsgBox("Now start the Rockstar Games launcher." & vbCrLf & vbCrLf & "After starting the launcher, the game will install a small update and then the path changing is completed!", MsgBoxStyle.Exclamation)
@@ -2227,12 +2227,11 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Handles Timer1 despite its name. On every tick the current position passes through the
-    ''' hidden Label12 and Label13 as text into My.Settings and is saved to disk, whether or not
-    ''' SaveToolPosition is on. That option only decides whether LoadSettings applies the stored
-    ''' position.
+    ''' On every tick the current position passes through the hidden Label12 and Label13 as text
+    ''' into My.Settings and is saved to disk, whether or not SaveToolPosition is on. That option
+    ''' only decides whether LoadSettings applies the stored position.
     ''' </summary>
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         Label12.Text = Me.Location.X
         Label13.Text = Me.Location.Y
