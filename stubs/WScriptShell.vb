@@ -7,10 +7,6 @@
 Namespace IWshRuntimeLibrary
 <System.Runtime.InteropServices.ProgId("WScript.Shell")>
 Public Class WshShell
-    Public Function SpecialFolders(ByVal name As String) As String
-        Return Environment.GetFolderPath(CType([Enum].Parse(GetType(Environment.SpecialFolder), name), Environment.SpecialFolder))
-    End Function
-
     Public Function ExpandEnvironmentStrings(ByVal text As String) As String
         Return Environment.ExpandEnvironmentVariables(text)
     End Function

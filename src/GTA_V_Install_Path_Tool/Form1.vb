@@ -479,9 +479,6 @@ Public Class Form1
         ' WScript.Shell is late-bound through COM, so member names such as CreateShortcut are only
         ' resolved at run time.
         shellObj = CreateObject("WScript.Shell")
-        shellObj = CreateObject("WScript.Shell")
-
-        shellObj.SpecialFolders("Desktop")
 
         ' The shortcut gives RAGEPluginHook the install folder as its working directory, which
         ' Process.Start on the exe alone would not set. It is created inside the folder named by
@@ -491,8 +488,8 @@ Public Class Form1
         ' have been written. ExpandEnvironmentStrings only changes a path that contains %name%
         ' variables.
         shortcutObj.TargetPath = shellObj.ExpandEnvironmentStrings(TextBox1.Text + "\RAGEPluginHook.exe")
-        shortcutObj.WorkingDirectory() = shellObj.ExpandEnvironmentStrings(TextBox1.Text)
-        shortcutObj.IconLocation = TextBox1.Text + "\RAGEPluginHook.exe," + CStr(0)
+        shortcutObj.WorkingDirectory = shellObj.ExpandEnvironmentStrings(TextBox1.Text)
+        shortcutObj.IconLocation = TextBox1.Text + "\RAGEPluginHook.exe,0"
         shortcutObj.Save()
 
         ' Starting a .lnk goes through the shell, which resolves the shortcut's target and working
