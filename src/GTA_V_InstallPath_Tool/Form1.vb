@@ -7,9 +7,9 @@ Public Class Form1
     ''' </summary>
     Public Shared ReadOnly Property Is64BitOperatingSystem As Boolean = Environment.Is64BitOperatingSystem
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim IsAdmin As New GetUserInformation
+        Dim UserInformation As New GetUserInformation
         Dim Administrator As Boolean
-        Administrator = IsAdmin.IsAdministrator
+        Administrator = UserInformation.IsAdministrator
         'Load Settings
         DebugModeToolStripMenuItem.Checked = My.Settings.Debug
         If Form1.Is64BitOperatingSystem = True Then

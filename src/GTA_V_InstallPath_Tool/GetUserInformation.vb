@@ -12,11 +12,10 @@ Public Class GetUserInformation
     End Property
 
     Private Function GetAdministrator() As Boolean
-        Dim Check = CType(My.User.CurrentPrincipal, WindowsPrincipal)
+        Dim Principal = CType(My.User.CurrentPrincipal, WindowsPrincipal)
         ' With no principal the function falls through and returns the Boolean default, False.
-        If Not Check Is Nothing Then
-            Dim HasAdminRights = CType(Check, WindowsPrincipal).IsInRole(WindowsBuiltInRole.Administrator)
-            Return HasAdminRights
+        If Not Principal Is Nothing Then
+            Return Principal.IsInRole(WindowsBuiltInRole.Administrator)
         End If
     End Function
 End Class
