@@ -21,7 +21,7 @@ Public Class Form1
             Else
                 Dim RegKey As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
                 If DebugModeToolStripMenuItem.Checked = True Then
-                    MsgBox("x64 Detected. Your Path value is: " & Chr(34) & RegKey & Chr(34))
+                    MsgBox("x64 Detected. Your Path value is: " & ControlChars.Quote & RegKey & ControlChars.Quote)
                 End If
                 TextBox1.Text = RegKey
             End If
@@ -32,7 +32,7 @@ Public Class Form1
             Else
                 Dim RegKey As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\Grand Theft Auto V", "InstallFolder", Nothing)
                 If DebugModeToolStripMenuItem.Checked = True Then
-                    MsgBox("x32 Detected. Your Path value is: " & Chr(34) & RegKey & Chr(34))
+                    MsgBox("x32 Detected. Your Path value is: " & ControlChars.Quote & RegKey & ControlChars.Quote)
                 End If
                 TextBox1.Text = RegKey
             End If
