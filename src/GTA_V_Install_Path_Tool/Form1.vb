@@ -373,7 +373,7 @@ Public Class Form1
     ''' <summary>
     ''' Uses the same slot mapping as SetRegistry. For an empty slot this is what shows the error,
     ''' since SetRegistry skips it without a word, and returns False. For a filled slot it writes
-    ''' the value and returns True; Button1_Click's own SetRegistry call then writes it again.
+    ''' the value and returns True.
     ''' </summary>
     Public Function CheckRadioAndSet() As Boolean
         If RadioButton1.Checked = True Then
@@ -744,9 +744,8 @@ Public Class Form1
 
         End Try
 
-        ' Order of the steps: the registry is written, then the cache is removed, then the launch,
-        ' then the launcher message, then the optional exit.
-        SetRegistry()
+        ' Order of the steps: CheckRadioAndSet has written the registry, then the cache is removed,
+        ' then the launch, then the launcher message, then the optional exit.
         If CheckBox1.Checked = True Then
             LaunchPath()
         End If
